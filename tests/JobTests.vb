@@ -15,6 +15,7 @@ Public Class JobTests
             Window.Dispose()
         Next
         Login.Dispose()
+        IO.File.Delete(Database.DbPathMain)
     End Sub
 
     Private Shared Function MainWindow() As FormMain
