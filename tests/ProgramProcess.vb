@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The program in a process of its own, for the jobs that end it: Exit on the login window, or
 ''' closing the main window after a login. Arguments: the database file, then Exit or CloseMain.
-''' Exit code 2 means the program did not end.
+''' Exit code 2: the login window closed and the program went on.
 ''' </summary>
 Module ProgramProcess
 

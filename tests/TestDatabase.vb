@@ -35,6 +35,11 @@ Module TestDatabase
         End Using
     End Function
 
+    ''' <summary>The password of the one Users row, decrypted.</summary>
+    Function StoredPassword() As String
+        Return Crypt.Decrypt(Query("SELECT Login_Password FROM Users").Rows.Cast(Of DataRow)().Single()(0))
+    End Function
+
     Function StoredCategories() As String()
         Return Query("SELECT Category_Name FROM Categories ORDER BY Category_ID").Rows.Cast(Of DataRow)().Select(Function(Row) CStr(Row(0))).ToArray()
     End Function
