@@ -23,6 +23,9 @@ Public Class FormCategories
         MyGraphics.DrawLine(MyPen, 0, 50, 616, 50)
         MyGraphics.FillRectangle(MyBrush, 0, 0, 616, 49)
         MyGraphics.DrawLine(MyPen, 0, 300, 616, 300)
+        MyGraphics.Dispose()
+        MyBrush.Dispose()
+        MyPen.Dispose()
     End Sub
 
     Private Sub FormCategories_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -89,6 +92,7 @@ Public Class FormCategories
         FormNewCategory.ShowDialog()
         Dim MyRow As DataRow
         Dim CategoryName As String = FormNewCategory.TextBoxInput.Text
+        FormNewCategory.Dispose()
         ' The text "-1" is neither added nor reported as empty.
         If CategoryName <> "" And CategoryName <> "-1" Then
             ListBoxCategories.Items.Add(CategoryName)
@@ -109,6 +113,7 @@ Public Class FormCategories
             FormEditCategory.TextBoxInput.Text = CStr(ListBoxCategories.Items(ListBoxCategories.SelectedIndex))
             FormEditCategory.ShowDialog()
             CategoryName = FormEditCategory.TextBoxInput.Text
+            FormEditCategory.Dispose()
             If CategoryName <> "" And CategoryName <> "-1" Then
                 ListBoxCategories.Items(ListBoxCategories.SelectedIndex) = CategoryName
                 CategoryRow(ListBoxCategories.SelectedIndex)("Category_Name") = CategoryName

@@ -9,7 +9,7 @@ Friend Class Dialogs
 
     Public ReadOnly Messages As New List(Of String)
     Private ReadOnly Answers As New Queue(Of Action(Of Form))
-    Private ReadOnly Answered As New List(Of Form)
+    Public ReadOnly Answered As New List(Of Form)
     Private WithEvents Clock As New Timer With {.Interval = 50}
 
     Public Sub New(ByVal ParamArray Answers() As Action(Of Form))

@@ -149,6 +149,7 @@ Public Class JobTests
             Categories.ButtonSaveChanges.PerformClick()
             Assert.Equal("Category name can not be empty!", Boxes.Messages(4))
             Assert.Equal(6, Boxes.Messages.Count)
+            Assert.All(Boxes.Answered.OfType(Of FormInputBox)(), Sub(Box) Assert.True(Box.IsDisposed))
         End Using
         Assert.Equal({"Food", "Home"}, StoredCategories())
         Assert.Equal({"Food", "Home"}, Items(Main.ListBoxCategories))
