@@ -53,8 +53,7 @@ Public Class FormCategories
 
     Private Sub ButtonDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDelete.Click
         If ListBoxCategories.SelectedIndex <> -1 Then
-            Dim Answer As Short = MsgBox("Are you sure that you want to delete this item?", 36)
-            If Answer = vbYes Then
+            If MsgBox("Are you sure that you want to delete this item?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                 ' The row is deleted before RemoveAt, while SelectedIndex still points at the
                 ' chosen item.
                 CategoryRow(ListBoxCategories.SelectedIndex).Delete()
@@ -100,7 +99,7 @@ Public Class FormCategories
             MyRow("Category_Name") = CategoryName
             Database.DbTableCategories.Rows.Add(MyRow)
         ElseIf CategoryName = "" And CategoryName <> "-1" Then
-            MsgBox("Category name can not be empty!", 48)
+            MsgBox("Category name can not be empty!", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
@@ -118,7 +117,7 @@ Public Class FormCategories
                 ListBoxCategories.Items(ListBoxCategories.SelectedIndex) = CategoryName
                 CategoryRow(ListBoxCategories.SelectedIndex)("Category_Name") = CategoryName
             ElseIf CategoryName = "" And CategoryName <> "-1" Then
-                MsgBox("Category name can not be empty!", 48)
+                MsgBox("Category name can not be empty!", MsgBoxStyle.Exclamation)
             End If
         End If
     End Sub
