@@ -98,7 +98,7 @@ Public Class FormCategories
             MyRow = Database.DbTableCategories.NewRow()
             MyRow("Category_Name") = CategoryName
             Database.DbTableCategories.Rows.Add(MyRow)
-        ElseIf CategoryName = "" And CategoryName <> "-1" Then
+        ElseIf CategoryName = "" Then
             MsgBox("Category name can not be empty!", MsgBoxStyle.Exclamation)
         End If
     End Sub
@@ -109,14 +109,14 @@ Public Class FormCategories
             Dim FormEditCategory As New FormInputBox
             FormEditCategory.TextBoxInput.MaxLength = 39
             FormEditCategory.LabelMessage.Text = "Please enter new category name."
-            FormEditCategory.TextBoxInput.Text = CStr(ListBoxCategories.Items(ListBoxCategories.SelectedIndex))
+            FormEditCategory.TextBoxInput.Text = ListBoxCategories.Items(ListBoxCategories.SelectedIndex)
             FormEditCategory.ShowDialog()
             CategoryName = FormEditCategory.TextBoxInput.Text
             FormEditCategory.Dispose()
             If CategoryName <> "" And CategoryName <> "-1" Then
                 ListBoxCategories.Items(ListBoxCategories.SelectedIndex) = CategoryName
                 CategoryRow(ListBoxCategories.SelectedIndex)("Category_Name") = CategoryName
-            ElseIf CategoryName = "" And CategoryName <> "-1" Then
+            ElseIf CategoryName = "" Then
                 MsgBox("Category name can not be empty!", MsgBoxStyle.Exclamation)
             End If
         End If
