@@ -12,7 +12,7 @@ Public Class FormLogin
 
         AcceptButton = ButtonLogin
 
-        ' Check for Database Upgarde 
+        ' Check for Database Upgrade
         Database.UpgradeDatabase(Database.DbPathMain)
 
         ' Read Table
